@@ -2,6 +2,10 @@ Namespace My
 
     Partial Friend Class MyApplication
 
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.LINQ_Entities.Form1
+        End Sub
+
     End Class
 
 End Namespace
