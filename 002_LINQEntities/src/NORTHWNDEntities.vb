@@ -9,6 +9,10 @@ Imports System.ComponentModel
 Imports System.Xml.Serialization
 Imports System.Runtime.Serialization
 
+<Assembly: EdmSchemaAttribute()>
+<Assembly: EdmRelationshipAttribute("NORTHWNDModel", "FK_Products_Categories", "Categories", Global.System.Data.Metadata.Edm.RelationshipMultiplicity.ZeroOrOne, GetType(Categories), "Products", Global.System.Data.Metadata.Edm.RelationshipMultiplicity.Many, GetType(Products))>
+<Assembly: EdmRelationshipAttribute("NORTHWNDModel", "FK_Orders_Customers", "Customers", Global.System.Data.Metadata.Edm.RelationshipMultiplicity.ZeroOrOne, GetType(Customers), "Orders", Global.System.Data.Metadata.Edm.RelationshipMultiplicity.Many, GetType(Orders))>
+
 #Region "Contexts"
 
 ''' <summary>
