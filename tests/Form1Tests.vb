@@ -1,10 +1,11 @@
 Public Class Form1Tests
 
-    ' Shows Form1, picks the number (Nothing picks none), clicks "Processar" and reads the grid.
-    Private Shared Function Processar(ByVal pick As String) As DataGridView
+    ' Shows Form1, picks the number (Nothing picks none) or types one, clicks "Processar" and reads the grid.
+    Private Shared Function Processar(ByVal pick As String, Optional ByVal typed As String = Nothing) As DataGridView
         Dim form As New Form1
         form.Show()
         If pick IsNot Nothing Then CType(form.Controls("ComboBox1"), ComboBox).SelectedItem = pick
+        If typed IsNot Nothing Then CType(form.Controls("ComboBox1"), ComboBox).Text = typed
         CType(form.Controls("Button1"), Button).PerformClick()
         Return CType(form.Controls("DataGridView1"), DataGridView)
     End Function
@@ -29,6 +30,13 @@ Public Class Form1Tests
         Dim grid = Processar(Nothing)
         Assert.Equal(New Object() {12, 3, 10, 2, 9, 7, 1, 4, 8, 6}, Column(grid, "ProductID"))
         Assert.Equal(New Object() {5S, 13S, 15S, 17S, 20S, 22S, 39S, 53S, 86S, 120S}, Column(grid, "UnitsInStock"))
+        grid.FindForm().Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProcessarTakesANumberTypedIntoTheComboBox()
+        Dim grid = Processar(Nothing, "30")
+        Assert.Equal(New Object() {1, 4, 8, 6}, Column(grid, "ProductID"))
         grid.FindForm().Close()
     End Sub
 

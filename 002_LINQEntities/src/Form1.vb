@@ -4,7 +4,7 @@ Public Class Form1
 
     Using nw As New NORTHWNDEntities
 
-      Dim n As Integer = CInt(ComboBox1.SelectedItem)
+      Dim n As Integer = CInt(Val(ComboBox1.Text))
 
       Dim q = From p In nw.Products _
           Where p.UnitsInStock > n _
